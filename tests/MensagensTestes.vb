@@ -19,7 +19,7 @@ Public Class MensagensTestes
         site.Enviar($"Component.wgx?id={id}", $"<b>Mensagem {id}</b>")
         Dim html As String = site.Abrir($"{pagina}?id={id}")
         Assert.Contains($"contenteditable=""true"" style=""flex:1;overflow:auto;border:1px solid #999""><b>Mensagem {id}</b></div>", html)
-        Assert.Matches($"var idComponente = ""{id}"";", html)
+        Assert.Contains($"var idComponente = ""{id}"";", html)
     End Sub
 
     <Fact>
