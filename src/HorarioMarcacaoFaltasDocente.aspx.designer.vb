@@ -12,7 +12,7 @@ Public Class webcomponent_horariomarcacaofaltasdocente_aspx
 
     Private Shared initialized As Boolean
     Private Shared stringResource As Object
-    Private Shared fileDependencies As Object
+    Private Shared wrappedFileDependencies As Object
 
     Public Sub New()
         Me.AppRelativeVirtualPath = "~/WebComponent/HorarioMarcacaoFaltasDocente.aspx"
@@ -20,7 +20,7 @@ Public Class webcomponent_horariomarcacaofaltasdocente_aspx
             stringResource = Me.ReadStringResource()
             Dim dependencies(0) As String
             dependencies(0) = "~/WebComponent/HorarioMarcacaoFaltasDocente.aspx"
-            fileDependencies = Me.GetWrappedFileDependencies(dependencies)
+            wrappedFileDependencies = Me.GetWrappedFileDependencies(dependencies)
             initialized = True
         End If
     End Sub
@@ -247,7 +247,7 @@ Public Class webcomponent_horariomarcacaofaltasdocente_aspx
         MyBase.FrameworkInitialize()
         Me.SetStringResourcePointer(stringResource, 0)
         BuildControlTree(Me)
-        Me.AddWrappedFileDependencies(fileDependencies)
+        Me.AddWrappedFileDependencies(wrappedFileDependencies)
         Me.Request.ValidateInput()
     End Sub
 

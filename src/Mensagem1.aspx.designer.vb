@@ -10,19 +10,19 @@ Namespace ASP
         Inherits GalmelioDestaques.Mensagem1
         Implements System.Web.SessionState.IRequiresSessionState
 
-        Private Shared __initialized As Boolean
-        Private Shared __stringResource As Object
-        Private Shared __fileDependencies As Object
+        Private Shared initialized As Boolean
+        Private Shared stringResource As Object
+        Private Shared wrappedFileDependencies As Object
 
         <DebuggerNonUserCode()>
         Public Sub New()
             Me.AppRelativeVirtualPath = "~/WebComponent/Mensagem1.aspx"
-            If Not __initialized Then
-                __stringResource = Me.ReadStringResource()
+            If Not initialized Then
+                stringResource = Me.ReadStringResource()
                 Dim dependencies(0) As String
                 dependencies(0) = "~/WebComponent/Mensagem1.aspx"
-                __fileDependencies = Me.GetWrappedFileDependencies(dependencies)
-                __initialized = True
+                wrappedFileDependencies = Me.GetWrappedFileDependencies(dependencies)
+                initialized = True
             End If
         End Sub
 
@@ -45,25 +45,25 @@ Namespace ASP
         End Property
 
         <DebuggerNonUserCode()>
-        Private Function __BuildControl__control3() As HtmlTitle
+        Private Function BuildTitleControl() As HtmlTitle
             Dim title As New HtmlTitle()
             Return title
         End Function
 
         <DebuggerNonUserCode()>
-        Private Function __BuildControl__control2() As HtmlHead
+        Private Function BuildHeadControl() As HtmlHead
             Dim head As New HtmlHead("head")
             Dim title As HtmlTitle
             Dim parser As IParserAccessor = head
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "   <script src=""Resources.Gizmox.WebGUI.Forms.Skins.CommonSkin.Interfaces.js.wgx"" type=""text/javascript""></script>" & vbCrLf & "        "))
-            title = __BuildControl__control3()
+            title = BuildTitleControl()
             parser.AddParsedSubObject(title)
             parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(2210, 680, True))
             Return head
         End Function
 
         <DebuggerNonUserCode()>
-        Private Function __BuildControl__control5() As System.Web.UI.ScriptReference
+        Private Function BuildCoreScriptReference() As System.Web.UI.ScriptReference
             Dim reference As New System.Web.UI.ScriptReference()
             reference.Assembly = "Telerik.Web.UI"
             reference.Name = "Telerik.Web.UI.Common.Core.js"
@@ -71,7 +71,7 @@ Namespace ASP
         End Function
 
         <DebuggerNonUserCode()>
-        Private Function __BuildControl__control6() As System.Web.UI.ScriptReference
+        Private Function BuildJQueryScriptReference() As System.Web.UI.ScriptReference
             Dim reference As New System.Web.UI.ScriptReference()
             reference.Assembly = "Telerik.Web.UI"
             reference.Name = "Telerik.Web.UI.Common.jQuery.js"
@@ -79,7 +79,7 @@ Namespace ASP
         End Function
 
         <DebuggerNonUserCode()>
-        Private Function __BuildControl__control7() As System.Web.UI.ScriptReference
+        Private Function BuildJQueryIncludeScriptReference() As System.Web.UI.ScriptReference
             Dim reference As New System.Web.UI.ScriptReference()
             reference.Assembly = "Telerik.Web.UI"
             reference.Name = "Telerik.Web.UI.Common.jQueryInclude.js"
@@ -87,84 +87,84 @@ Namespace ASP
         End Function
 
         <DebuggerNonUserCode()>
-        Private Sub __BuildControl__control4(__ctrl As System.Web.UI.ScriptReferenceCollection)
-            Dim coreScript As System.Web.UI.ScriptReference = __BuildControl__control5()
-            __ctrl.Add(coreScript)
-            Dim jQueryScript As System.Web.UI.ScriptReference = __BuildControl__control6()
-            __ctrl.Add(jQueryScript)
-            Dim jQueryIncludeScript As System.Web.UI.ScriptReference = __BuildControl__control7()
-            __ctrl.Add(jQueryIncludeScript)
+        Private Sub BuildScripts(scripts As System.Web.UI.ScriptReferenceCollection)
+            Dim coreScript As System.Web.UI.ScriptReference = BuildCoreScriptReference()
+            scripts.Add(coreScript)
+            Dim jQueryScript As System.Web.UI.ScriptReference = BuildJQueryScriptReference()
+            scripts.Add(jQueryScript)
+            Dim jQueryIncludeScript As System.Web.UI.ScriptReference = BuildJQueryIncludeScriptReference()
+            scripts.Add(jQueryIncludeScript)
         End Sub
 
         <DebuggerNonUserCode()>
-        Private Function __BuildControlRadScriptManager1() As Telerik.Web.UI.RadScriptManager
+        Private Function BuildRadScriptManager1() As Telerik.Web.UI.RadScriptManager
             Dim scriptManager As New Telerik.Web.UI.RadScriptManager()
             Me.RadScriptManager1 = scriptManager
             scriptManager.ID = "RadScriptManager1"
-            __BuildControl__control4(scriptManager.Scripts)
+            BuildScripts(scriptManager.Scripts)
             Return scriptManager
         End Function
 
         <DebuggerNonUserCode()>
-        Private Function __BuildControl__control11() As Telerik.Web.UI.EditorTool
+        Private Function BuildBoldTool() As Telerik.Web.UI.EditorTool
             Dim tool As New Telerik.Web.UI.EditorTool()
             tool.Name = "bold"
             Return tool
         End Function
 
         <DebuggerNonUserCode()>
-        Private Function __BuildControl__control12() As Telerik.Web.UI.EditorTool
+        Private Function BuildItalicTool() As Telerik.Web.UI.EditorTool
             Dim tool As New Telerik.Web.UI.EditorTool()
             tool.Name = "italic"
             Return tool
         End Function
 
         <DebuggerNonUserCode()>
-        Private Function __BuildControl__control13() As Telerik.Web.UI.EditorTool
+        Private Function BuildUnderlineTool() As Telerik.Web.UI.EditorTool
             Dim tool As New Telerik.Web.UI.EditorTool()
             tool.Name = "underline"
             Return tool
         End Function
 
         <DebuggerNonUserCode()>
-        Private Function __BuildControl__control14() As Telerik.Web.UI.EditorTool
+        Private Function BuildInsertLinkTool() As Telerik.Web.UI.EditorTool
             Dim tool As New Telerik.Web.UI.EditorTool()
             tool.Name = "InsertLink"
             Return tool
         End Function
 
         <DebuggerNonUserCode()>
-        Private Sub __BuildControl__control10(__ctrl As Telerik.Web.UI.EditorToolBaseCollection)
-            Dim boldTool As Telerik.Web.UI.EditorTool = __BuildControl__control11()
-            __ctrl.Add(boldTool)
-            Dim italicTool As Telerik.Web.UI.EditorTool = __BuildControl__control12()
-            __ctrl.Add(italicTool)
-            Dim underlineTool As Telerik.Web.UI.EditorTool = __BuildControl__control13()
-            __ctrl.Add(underlineTool)
-            Dim linkTool As Telerik.Web.UI.EditorTool = __BuildControl__control14()
-            __ctrl.Add(linkTool)
+        Private Sub BuildTools(tools As Telerik.Web.UI.EditorToolBaseCollection)
+            Dim boldTool As Telerik.Web.UI.EditorTool = BuildBoldTool()
+            tools.Add(boldTool)
+            Dim italicTool As Telerik.Web.UI.EditorTool = BuildItalicTool()
+            tools.Add(italicTool)
+            Dim underlineTool As Telerik.Web.UI.EditorTool = BuildUnderlineTool()
+            tools.Add(underlineTool)
+            Dim linkTool As Telerik.Web.UI.EditorTool = BuildInsertLinkTool()
+            tools.Add(linkTool)
         End Sub
 
         <DebuggerNonUserCode()>
-        Private Function __BuildControl__control9() As Telerik.Web.UI.EditorToolGroup
+        Private Function BuildToolGroup() As Telerik.Web.UI.EditorToolGroup
             Dim toolGroup As New Telerik.Web.UI.EditorToolGroup()
-            __BuildControl__control10(toolGroup.Tools)
+            BuildTools(toolGroup.Tools)
             Return toolGroup
         End Function
 
         <DebuggerNonUserCode()>
-        Private Sub __BuildControl__control8(__ctrl As Telerik.Web.UI.EditorToolGroupCollection)
-            Dim toolGroup As Telerik.Web.UI.EditorToolGroup = __BuildControl__control9()
-            __ctrl.Add(toolGroup)
+        Private Sub BuildToolGroups(toolGroups As Telerik.Web.UI.EditorToolGroupCollection)
+            Dim toolGroup As Telerik.Web.UI.EditorToolGroup = BuildToolGroup()
+            toolGroups.Add(toolGroup)
         End Sub
 
         <DebuggerNonUserCode()>
-        Private Sub __BuildControl__control15(__ctrl As Telerik.Web.UI.Editor.TrackChangesSettings)
-            __ctrl.CanAcceptTrackChanges = False
+        Private Sub BuildTrackChangesSettings(settings As Telerik.Web.UI.Editor.TrackChangesSettings)
+            settings.CanAcceptTrackChanges = False
         End Sub
 
         <DebuggerNonUserCode()>
-        Private Function __BuildControlRadEditor1() As Telerik.Web.UI.RadEditor
+        Private Function BuildRadEditor1() As Telerik.Web.UI.RadEditor
             Dim editor As New Telerik.Web.UI.RadEditor()
             Me.RadEditor1 = editor
             editor.ApplyStyleSheetSkin(Me)
@@ -181,13 +181,13 @@ Namespace ASP
             editor.OnClientCommandExecuted = "ValidaAlteracaoMensagem"
             editor.OnClientDomChange = "ValidaAlteracaoMensagem"
             editor.OnClientPasteHtml = "ValidaAlteracaoMensagem"
-            __BuildControl__control8(editor.Tools)
-            __BuildControl__control15(editor.TrackChangesSettings)
+            BuildToolGroups(editor.Tools)
+            BuildTrackChangesSettings(editor.TrackChangesSettings)
             Return editor
         End Function
 
         <DebuggerNonUserCode()>
-        Private Function __BuildControlform1() As HtmlForm
+        Private Function BuildForm1() As HtmlForm
             Dim htmlForm As New HtmlForm()
             Me.form1 = htmlForm
             htmlForm.ID = "form1"
@@ -195,43 +195,43 @@ Namespace ASP
             Dim editor As Telerik.Web.UI.RadEditor
             Dim parser As IParserAccessor = htmlForm
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "        "))
-            scriptManager = __BuildControlRadScriptManager1()
+            scriptManager = BuildRadScriptManager1()
             parser.AddParsedSubObject(scriptManager)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "        <div id=""Esq"" >" & vbCrLf & "            "))
-            editor = __BuildControlRadEditor1()
+            editor = BuildRadEditor1()
             parser.AddParsedSubObject(editor)
             parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(2890, 504, True))
             Return htmlForm
         End Function
 
         <DebuggerNonUserCode()>
-        Private Sub __BuildControlTree(__ctrl As webcomponent_mensagem1_aspx)
+        Private Sub BuildControlTree(page As webcomponent_mensagem1_aspx)
             Me.InitializeCulture()
-            Dim head As HtmlHead = __BuildControl__control2()
+            Dim head As HtmlHead = BuildHeadControl()
             Dim htmlForm As HtmlForm
-            Dim parser As IParserAccessor = __ctrl
+            Dim parser As IParserAccessor = page
             parser.AddParsedSubObject(head)
-            htmlForm = __BuildControlform1()
+            htmlForm = BuildForm1()
             parser.AddParsedSubObject(htmlForm)
-            __ctrl.SetRenderMethodDelegate(New RenderMethod(AddressOf __Render__control1))
+            page.SetRenderMethodDelegate(New RenderMethod(AddressOf RenderPage))
         End Sub
 
-        Private Sub __Render__control1(__w As HtmlTextWriter, parameterContainer As Control)
-            __w.Write(vbCrLf & vbCrLf & "    <!DOCTYPE html PUBLIC ""-//W3C//DTD XHTML 1.0 Transitional//EN"" ""http://www.w3.org/TR/xhtml1/DTD/xhtml1-transitional.dtd"">" & vbCrLf & "    <html xmlns=""http://www.w3.org/1999/xhtml"">" & vbCrLf & "    ")
-            parameterContainer.Controls(0).RenderControl(__w)
-            __w.Write(vbCrLf & "    <body style=""width: 315px; height: 64px;"">" & vbCrLf & "        ")
-            parameterContainer.Controls(1).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 3394, 746, True)
-            __w.Write(CType(Me.PageContext, Gizmox.WebGUI.Forms.RegisteredComponent).ID)
-            Me.WriteUTF8ResourceString(__w, 4140, 341, True)
+        Private Sub RenderPage(writer As HtmlTextWriter, parameterContainer As Control)
+            writer.Write(vbCrLf & vbCrLf & "    <!DOCTYPE html PUBLIC ""-//W3C//DTD XHTML 1.0 Transitional//EN"" ""http://www.w3.org/TR/xhtml1/DTD/xhtml1-transitional.dtd"">" & vbCrLf & "    <html xmlns=""http://www.w3.org/1999/xhtml"">" & vbCrLf & "    ")
+            parameterContainer.Controls(0).RenderControl(writer)
+            writer.Write(vbCrLf & "    <body style=""width: 315px; height: 64px;"">" & vbCrLf & "        ")
+            parameterContainer.Controls(1).RenderControl(writer)
+            Me.WriteUTF8ResourceString(writer, 3394, 746, True)
+            writer.Write(CType(Me.PageContext, Gizmox.WebGUI.Forms.RegisteredComponent).ID)
+            Me.WriteUTF8ResourceString(writer, 4140, 341, True)
         End Sub
 
         <DebuggerNonUserCode()>
         Protected Overrides Sub FrameworkInitialize()
             MyBase.FrameworkInitialize()
-            Me.SetStringResourcePointer(__stringResource, 0)
-            __BuildControlTree(Me)
-            Me.AddWrappedFileDependencies(__fileDependencies)
+            Me.SetStringResourcePointer(stringResource, 0)
+            BuildControlTree(Me)
+            Me.AddWrappedFileDependencies(wrappedFileDependencies)
         End Sub
 
         <DebuggerNonUserCode()>

@@ -12,7 +12,7 @@ Public Class webcomponent_mensagemoficios_aspx
 
     Private Shared initialized As Boolean
     Private Shared stringResource As Object
-    Private Shared fileDependencies As Object
+    Private Shared wrappedFileDependencies As Object
 
     Public Sub New()
         Me.AppRelativeVirtualPath = "~/WebComponent/MensagemOficios.aspx"
@@ -20,7 +20,7 @@ Public Class webcomponent_mensagemoficios_aspx
             stringResource = Me.ReadStringResource()
             Dim dependencies(0) As String
             dependencies(0) = "~/WebComponent/MensagemOficios.aspx"
-            fileDependencies = Me.GetWrappedFileDependencies(dependencies)
+            wrappedFileDependencies = Me.GetWrappedFileDependencies(dependencies)
             initialized = True
         End If
     End Sub
@@ -170,7 +170,7 @@ Public Class webcomponent_mensagemoficios_aspx
         MyBase.FrameworkInitialize()
         Me.SetStringResourcePointer(stringResource, 0)
         BuildControlTree(Me)
-        Me.AddWrappedFileDependencies(fileDependencies)
+        Me.AddWrappedFileDependencies(wrappedFileDependencies)
         Me.Request.ValidateInput()
     End Sub
 
