@@ -156,7 +156,7 @@ Public Class webcomponent_horariomarcacaofaltasdocente_aspx
         scheduler.ID = "RadScheduler1"
         scheduler.DataKeyField = "Id"
         scheduler.DataSubjectField = "Subject"
-        scheduler.OverflowBehavior = CType(2, Telerik.Web.UI.OverflowBehavior)
+        scheduler.OverflowBehavior = Telerik.Web.UI.OverflowBehavior.Auto
         scheduler.Height = New System.Web.UI.WebControls.Unit(100.0R, System.Web.UI.WebControls.UnitType.Percentage)
         scheduler.DataStartField = "Begining"
         scheduler.DataEndField = "Ending"
@@ -172,7 +172,6 @@ Public Class webcomponent_horariomarcacaofaltasdocente_aspx
         scheduler.ShowAllDayRow = False
         scheduler.ShowNavigationPane = True
         scheduler.Culture = New System.Globalization.CultureInfo("pt-PT")
-        scheduler.Localization.AdvancedCalendarToday = "Hoje"
         scheduler.Localization.HeaderToday = "Hoje"
         BuildTimelineViewSettings(scheduler.TimelineView)
         BuildWeekViewSettings(scheduler.WeekView)

@@ -171,10 +171,8 @@ Namespace ASP
             editor.ID = "RadEditor1"
             editor.EditModes = Telerik.Web.UI.EditModes.Design
             editor.ExternalDialogsPath = "~/WebComponent/EditorDialogs/"
-            Dim size As New Unit(365.0R, UnitType.Pixel)
-            editor.Width = size
-            size = New Unit(155.0R, UnitType.Pixel)
-            editor.Height = size
+            editor.Width = New Unit(365.0R, UnitType.Pixel)
+            editor.Height = New Unit(155.0R, UnitType.Pixel)
             editor.StripFormattingOnPaste = Telerik.Web.UI.EditorStripFormattingOptions.None
             editor.StripFormattingOptions = Telerik.Web.UI.EditorStripFormattingOptions.AllExceptNewLines
             editor.OnClientLoad = "OnClientLoad"
@@ -222,7 +220,7 @@ Namespace ASP
             writer.Write(vbCrLf & "    <body style=""width: 315px; height: 64px;"">" & vbCrLf & "        ")
             parameterContainer.Controls(1).RenderControl(writer)
             Me.WriteUTF8ResourceString(writer, 3394, 746, True)
-            writer.Write(CType(Me.PageContext, Gizmox.WebGUI.Forms.RegisteredComponent).ID)
+            writer.Write(Me.PageContext.ID)
             Me.WriteUTF8ResourceString(writer, 4140, 341, True)
         End Sub
 

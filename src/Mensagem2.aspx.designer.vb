@@ -171,10 +171,8 @@ Namespace ASP
             editor.ID = "RadEditor1"
             editor.EditModes = Telerik.Web.UI.EditModes.Design
             editor.ExternalDialogsPath = "~/WebComponent/EditorDialogs/"
-            Dim size As New Unit(363.0R, UnitType.Pixel)
-            editor.Width = size
-            size = New Unit(155.0R, UnitType.Pixel)
-            editor.Height = size
+            editor.Width = New Unit(363.0R, UnitType.Pixel)
+            editor.Height = New Unit(155.0R, UnitType.Pixel)
             editor.StripFormattingOnPaste = Telerik.Web.UI.EditorStripFormattingOptions.None
             editor.StripFormattingOptions = Telerik.Web.UI.EditorStripFormattingOptions.AllExceptNewLines
             editor.OnClientLoad = "OnClientLoad"
@@ -222,7 +220,7 @@ Namespace ASP
             writer.Write(vbCrLf & "    <body style=""width: 313px; height: 95px;"">" & vbCrLf & "        ")
             parameterContainer.Controls(1).RenderControl(writer)
             Me.WriteUTF8ResourceString(writer, 1174, 744, True)
-            writer.Write(CType(Me.PageContext, Gizmox.WebGUI.Forms.RegisteredComponent).ID)
+            writer.Write(Me.PageContext.ID)
             Me.WriteUTF8ResourceString(writer, 1918, 292, True)
         End Sub
 

@@ -109,13 +109,13 @@ Public Class webcomponent_mensagemoficios_aspx
         RadEditor1 = editor
         editor.ApplyStyleSheetSkin(Me)
         editor.ID = "RadEditor1"
-        editor.EditModes = CType(1, Telerik.Web.UI.EditModes)
+        editor.EditModes = Telerik.Web.UI.EditModes.Design
         editor.Width = New System.Web.UI.WebControls.Unit(485.0R, System.Web.UI.WebControls.UnitType.Pixel)
         editor.Height = New System.Web.UI.WebControls.Unit(460.0R, System.Web.UI.WebControls.UnitType.Pixel)
         editor.OnClientLoad = "OnClientLoad"
         editor.OnClientCommandExecuted = "ValidaAlteracaoMensagem"
         editor.OnClientPasteHtml = "OnClientPasteHtml"
-        editor.StripFormattingOnPaste = CType(0, Telerik.Web.UI.EditorStripFormattingOptions)
+        editor.StripFormattingOnPaste = Telerik.Web.UI.EditorStripFormattingOptions.None
         editor.NewLineMode = CType(2, Telerik.Web.UI.EditorNewLineModes)
         editor.StripFormattingOptions = CType(1300, Telerik.Web.UI.EditorStripFormattingOptions)
         editor.ContentFilters = CType(57341, Telerik.Web.UI.EditorFilters)
@@ -162,7 +162,7 @@ Public Class webcomponent_mensagemoficios_aspx
         writer.Write(vbCrLf & "        <script type=""text/javascript"" src=""")
         writer.Write(RootPath)
         Me.WriteUTF8ResourceString(writer, 5862, 1608, True)
-        writer.Write(DirectCast(Me.PageContext, Gizmox.WebGUI.Forms.RegisteredComponent).ID)
+        writer.Write(Me.PageContext.ID)
         Me.WriteUTF8ResourceString(writer, 7470, 818, True)
     End Sub
 
